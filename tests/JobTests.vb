@@ -35,7 +35,8 @@ Public Class DriveTests
         Using form As New main()
             Assert.Equal(1234.5, form.BytesToMegabytes(1294467072))
             Assert.Equal("1234.5 (MB)", form.BytesToMegabytes(1294467072) & " (MB)")
-            Assert.Equal(1048576.0, form.BytesToMegabytes(1099511627776))
+            ' One byte short of 1 TiB rounds up through "1,048,576.00".
+            Assert.Equal(1048576.0, form.BytesToMegabytes(1099511627775))
         End Using
     End Sub
 
