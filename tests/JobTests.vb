@@ -43,23 +43,28 @@ Public Class DriveTests
 End Class
 
 Public Class ResetTests
+    Implements IDisposable
+
+    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
 
     ''' <summary>
     ''' A folder with a read-only file and a read-only subfolder holding a read-only file: three
     ''' entries in all, two of them in the top folder.
     ''' </summary>
-    Private Shared Function ReadOnlyTree() As String
-        Dim dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    Sub New()
         Directory.CreateDirectory(Path.Combine(dir, "sub"))
         File.WriteAllText(Path.Combine(dir, "a.txt"), "")
         File.WriteAllText(Path.Combine(dir, "sub", "b.txt"), "")
         For Each entry In {"a.txt", "sub/b.txt", "sub"}
             File.SetAttributes(Path.Combine(dir, entry), FileAttributes.ReadOnly)
         Next
-        Return dir
-    End Function
+    End Sub
 
-    Private Shared Sub AssertAllWritable(dir As String)
+    Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(dir, True)
+    End Sub
+
+    Private Sub AssertAllWritable()
         For Each entry In Directory.GetFileSystemEntries(dir, "*", SearchOption.AllDirectories)
             Assert.False(File.GetAttributes(entry).HasFlag(FileAttributes.ReadOnly), entry)
         Next
@@ -67,7 +72,6 @@ Public Class ResetTests
 
     <Fact>
     Sub Reset_ClearsEveryEntryAndSaysSo()
-        Dim dir = ReadOnlyTree()
         Using form = ShowMain()
             form.cmbUSB.Items.Add(dir)
             Try
@@ -78,19 +82,18 @@ Public Class ResetTests
             End Try
             Dim seen = Boxes(Sub() form.MetroButton3.PerformClick())
             Assert.Equal("Success: " & dir & " recovered successfully!", seen(0))
-            AssertAllWritable(dir)
+            AssertAllWritable()
         End Using
     End Sub
 
     <Fact>
     Sub ScanFiles_CountsEntriesIntoTheProgressBar()
-        Dim dir = ReadOnlyTree()
         Using form = ShowMain()
             Dim maximum = form.pbar.Maximum
             GetType(main).GetMethod("ScanFiles", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {dir})
             Assert.Equal(maximum + 3, form.pbar.Maximum)
             Assert.Equal(3, form.pbar.Value)
-            AssertAllWritable(dir)
+            AssertAllWritable()
         End Using
     End Sub
 
