@@ -4,7 +4,6 @@
 ''' </summary>
 Friend Module Ui
 
-    Public Const WM_HOTKEY As Integer = &H312
     Public Const WM_DEVICECHANGE As Integer = &H219
 
     Function ShowMain() As main
