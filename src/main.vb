@@ -77,8 +77,10 @@ Public Class main
 
                     Me.Focus()
                     Me.BringToFront()
-                    ' TopMost is set here and is not cleared in this handler.
+                    ' TopMost is set and cleared again, which raises the window without keeping it
+                    ' above the others.
                     Me.TopMost = True
+                    Me.TopMost = False
 
 
                 Case "3"
@@ -261,6 +263,7 @@ Public Class main
         Try
             ' The scan runs on the UI thread, so the form does not respond until it finishes.
             Cursor.Current = Cursors.WaitCursor
+            pbar.Maximum = 0
             ' With no removable drive listed, SelectedItem is Nothing. ToString then throws, and
             ' the catch below shows the error.
             ScanFiles(cmbUSB.SelectedItem.ToString)
@@ -402,7 +405,7 @@ Public Class main
                     lblVolumeLabel.Text = "None"
                 End If
                 lblFileSystem.Text = DriveInformation.DriveFormat
-                lblType.Text = DriveInformation.DriveType
+                lblType.Text = DriveInformation.DriveType.ToString
                 lblRootDir.Text = DriveInformation.RootDirectory.FullName
                 lblCapacity.Text = BytesToMegabytes(DriveInformation.TotalSize) & " (MB)"
                 lblAvalspace.Text = BytesToMegabytes(DriveInformation.TotalFreeSpace) & " (MB)"
@@ -443,7 +446,6 @@ Public Class main
             e.Graphics.FillPie(Brushes.Fuchsia, Rect, 0, Piemark)
             'UsedPie
             e.Graphics.FillPie(Brushes.Blue, Rect, Piemark, 360 - Piemark)
-            Application.DoEvents()
         End If
     End Sub
 

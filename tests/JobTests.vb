@@ -100,10 +100,9 @@ Public Class ResetTests
     <Fact>
     Sub Reset_WithNoDriveChosen_ShowsTheErrorAndChangesNothing()
         Using form = ShowMain()
-            Dim maximum = form.pbar.Maximum
             Dim seen = Boxes(Sub() form.MetroButton3.PerformClick())
             Assert.StartsWith("Error: ", Assert.Single(seen))
-            Assert.Equal(maximum, form.pbar.Maximum)
+            Assert.Equal(0, form.pbar.Maximum)
         End Using
     End Sub
 
@@ -128,13 +127,13 @@ Public Class LaunchTests
     End Sub
 
     <Fact>
-    Sub AltU_MaximizesAndKeepsOnTop()
+    Sub AltU_MaximizesWithoutStayingOnTop()
         ' Shown, the window's state is the window manager's to grant; a window that cannot be
         ' resized is never maximized by it. Not yet shown, the form keeps the state it was given.
         Using form As New main()
             Send(form, main._HOTKEY, 2)
             Assert.Equal(FormWindowState.Maximized, form.WindowState)
-            Assert.True(form.TopMost)
+            Assert.False(form.TopMost)
         End Using
     End Sub
 
