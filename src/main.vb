@@ -10,7 +10,7 @@ Public Class main
     ''' <summary>
     ''' Windows message number for WM_HOTKEY.
     ''' </summary>
-    Public Const _HOTKEY As Int32 = &H312
+    Public Const WM_HOTKEY As Int32 = &H312
 
     ''' <summary>
     ''' wParam values that come with WM_DEVICECHANGE. Only arrival and remove-complete are acted on.
@@ -55,7 +55,7 @@ Public Class main
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 
 
-        If (m.Msg = _HOTKEY) Then
+        If (m.Msg = WM_HOTKEY) Then
             Dim id As IntPtr = m.WParam
 
             ' WParam carries the id given to RegisterHotKey: 1 is Alt+E, 2 is Alt+U, 3 is Alt+R, 4

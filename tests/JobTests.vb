@@ -118,11 +118,11 @@ Public Class LaunchTests
             Assert.Equal({"Error: Access denied"}, Boxes(Sub() form.MetroButton4.PerformClick()))
             Assert.Equal({"Information: Access denied"}, Boxes(Sub() form.MetroButton5.PerformClick()))
             Assert.Equal({"Information: Access denied"}, Boxes(Sub() form.MetroButton6.PerformClick()))
-            Assert.Equal({"Error: Access denied"}, Boxes(Sub() Send(form, main._HOTKEY, 3)))
-            Assert.Equal({"Information: Access denied"}, Boxes(Sub() Send(form, main._HOTKEY, 4)))
+            Assert.Equal({"Error: Access denied"}, Boxes(Sub() Send(form, main.WM_HOTKEY, 3)))
+            Assert.Equal({"Information: Access denied"}, Boxes(Sub() Send(form, main.WM_HOTKEY, 4)))
             ' eject_usb runs.
             Assert.Empty(Boxes(Sub() form.RemoveUsbToolStripMenuItem.PerformClick()))
-            Assert.Empty(Boxes(Sub() Send(form, main._HOTKEY, 1)))
+            Assert.Empty(Boxes(Sub() Send(form, main.WM_HOTKEY, 1)))
         End Using
     End Sub
 
@@ -131,7 +131,7 @@ Public Class LaunchTests
         ' Shown, the window's state is the window manager's to grant; a window that cannot be
         ' resized is never maximized by it. Not yet shown, the form keeps the state it was given.
         Using form As New main()
-            Send(form, main._HOTKEY, 2)
+            Send(form, main.WM_HOTKEY, 2)
             Assert.Equal(FormWindowState.Maximized, form.WindowState)
             Assert.False(form.TopMost)
         End Using
