@@ -226,9 +226,9 @@ Public Class main
         aboutusgrp.Visible = False
 
         ' Only removable drives that are ready are listed. Drives with no media are skipped.
-        Dim drivers = From dr As DriveInfo In DriveInfo.GetDrives Where dr.IsReady = True AndAlso dr.DriveType = DriveType.Removable
+        Dim drives = From dr As DriveInfo In DriveInfo.GetDrives Where dr.IsReady = True AndAlso dr.DriveType = DriveType.Removable
 
-        For Each usb In drivers
+        For Each usb In drives
             cmbUSB.Items.Add(usb.Name)
             ' Only the first assignment changes the index and raises SelectedIndexChanged, so the
             ' details shown are for the first drive.
