@@ -382,8 +382,7 @@ Public Class main
     ''' </summary>
     Function BytesToMegabytes(ByVal Bytes As Double) As Double
         Dim Megabytes As Double = Bytes / 1024 / 1024
-        BytesToMegabytes = Format(Megabytes, "###,###,##0.00")
-        Return BytesToMegabytes
+        Return Format(Megabytes, "###,###,##0.00")
     End Function
     Dim Piemark As Single
     Dim IsInfoAvailiable As Boolean = False
